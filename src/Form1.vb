@@ -1,0 +1,6 @@
+''' <summary>
+''' Has no members, and nothing in Form3 refers to it.
+''' </summary>
+Class Form1
+
+End Class
