@@ -382,7 +382,7 @@ Public Class Form2
         End If
     End Sub
 
-    Private Sub btnStop_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
+    Private Sub PStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
         If btnStop.Enabled = True Then
             bnStart.Enabled = True
             txtOpen.Text = ""
@@ -419,7 +419,7 @@ err_handler:
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub bPause_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         bnStart.Enabled = True
         On Error GoTo err_handler
 
