@@ -72,7 +72,8 @@ Public Class Dialogs
         End While
     End Sub
 
-    ''' <summary>Pumps the form's messages until the condition holds, and fails after 30 seconds.</summary>
+    ''' <summary>Pumps the form's messages until the condition holds, and fails after 30 seconds. A test that
+    ''' starts a worker waits here until it is no longer busy: its completion is posted to this thread.</summary>
     Public Shared Sub WaitFor(ByVal condition As Func(Of Boolean))
         Dim until = DateTime.Now.AddSeconds(30)
         While Not condition() AndAlso DateTime.Now < until
