@@ -2,14 +2,8 @@ Imports System.IO
 Imports System.Reflection
 
 Public Class ConvertTests
-    Implements IDisposable
-    Private ReadOnly dialogs As New Dialogs()
-    Private ReadOnly form As New flvConvert.Form2()
+    Inherits FormTest(Of flvConvert.Form2)
     Private ReadOnly folder As String = Site.NewFolder()
-
-    Public Sub New()
-        form.Show()
-    End Sub
 
     Private Sub Choose(ByVal input As String, ByVal output As String)
         dialogs.FileNames.Enqueue(input)
@@ -18,16 +12,21 @@ Public Class ConvertTests
         form.bnSave.PerformClick()
     End Sub
 
-    ''' <summary>Starts a conversion that runs until it is ended: its input lists a pipe that nothing writes.</summary>
-    Private Function StartEndless() As Process
+    ''' <summary>Clicks the picture during a conversion that runs until it is ended (its input lists a pipe
+    ''' that nothing writes), checks what the form then says, and waits until the encoder has ended.</summary>
+    Private Sub EndRunningConversion(ByVal picture As PictureBox, ByVal status As String, ByVal message As String)
         Directory.CreateDirectory(Path.Combine(folder, "pipe"))
         Process.Start("mkfifo", """" & Path.Combine(folder, "pipe", "fifo") & """").WaitForExit()
         File.WriteAllText(Path.Combine(folder, "endless.ffconcat"), "ffconcat version 1.0" & vbLf & "file pipe/fifo" & vbLf)
         Choose(Path.Combine(folder, "endless.ffconcat"), Path.Combine(folder, "out.wav"))
         form.bnStart.PerformClick()
         Dialogs.WaitFor(Function() form.lblInfo.Text = "Encoding" AndAlso Not form.bnStart.Enabled)
-        Return CType(GetType(flvConvert.Form2).GetField("proc", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form), Process)
-    End Function
+        Dim encoder = CType(GetType(flvConvert.Form2).GetField("proc", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form), Process)
+        Dialogs.Click(picture)
+        Assert.Equal(status, form.lblInfo.Text)
+        Assert.Equal({message}, dialogs.Messages)
+        Dialogs.WaitFor(Function() encoder.HasExited AndAlso Not form.BackgroundWorker1.IsBusy)
+    End Sub
 
     <Fact>
     Public Sub ConvertTurnsTheOpenedFileIntoTheSavedOne()
@@ -61,23 +60,11 @@ Public Class ConvertTests
 
     <Fact>
     Public Sub TheStopPictureCancelsAndKillsTheEncoder()
-        Dim encoder = StartEndless()
-        Dialogs.Click(form.PStop)
-        Assert.Equal("Canceled", form.lblInfo.Text)
-        Assert.Equal({"Conversion cancelled!"}, dialogs.Messages)
-        Dialogs.WaitFor(Function() encoder.HasExited AndAlso Not form.BackgroundWorker1.IsBusy)
+        EndRunningConversion(form.PStop, "Canceled", "Conversion cancelled!")
     End Sub
 
     <Fact>
     Public Sub ThePausePictureCancelsAndKillsTheEncoder()
-        Dim encoder = StartEndless()
-        Dialogs.Click(form.bPause)
-        Assert.Equal("Paused", form.lblInfo.Text)
-        Assert.Equal({"Conversion Paused"}, dialogs.Messages)
-        Dialogs.WaitFor(Function() encoder.HasExited AndAlso Not form.BackgroundWorker1.IsBusy)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        dialogs.Dispose()
+        EndRunningConversion(form.bPause, "Paused", "Conversion Paused")
     End Sub
 End Class

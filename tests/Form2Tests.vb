@@ -1,13 +1,7 @@
 Imports System.IO
 
 Public Class Form2Tests
-    Implements IDisposable
-    Private ReadOnly dialogs As New Dialogs()
-    Private ReadOnly form As New flvConvert.Form2()
-
-    Public Sub New()
-        form.Show()
-    End Sub
+    Inherits FormTest(Of flvConvert.Form2)
 
     <Fact>
     Public Sub PasteShowsTheLinksThumbnail()
@@ -81,9 +75,5 @@ Public Class Form2Tests
     Public Sub SaveThumbnailOpensForm3()
         Dialogs.Click(form.PictureBox5)
         Assert.Contains(Application.OpenForms.Cast(Of Form)(), Function(f) TypeOf f Is flvConvert.Form3 AndAlso f.Visible)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        dialogs.Dispose()
     End Sub
 End Class

@@ -1,14 +1,8 @@
 Imports System.IO
 
 Public Class Form3Tests
-    Implements IDisposable
-    Private ReadOnly dialogs As New Dialogs()
-    Private ReadOnly form As New flvConvert.Form3()
+    Inherits FormTest(Of flvConvert.Form3)
     Private ReadOnly folder As String = Site.NewFolder()
-
-    Public Sub New()
-        form.Show()
-    End Sub
 
     ''' <summary>Pastes the text, presses Download, saves as the name and waits until Download is enabled again.</summary>
     Private Sub Download(ByVal text As String, ByVal name As String)
@@ -76,9 +70,5 @@ Public Class Form3Tests
         form.Button2.PerformClick()
         Assert.True(form.IsDisposed)
         Assert.True(flvConvert.My.MyProject.Forms.Form2.Visible)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        dialogs.Dispose()
     End Sub
 End Class

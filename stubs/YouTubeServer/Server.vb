@@ -11,7 +11,7 @@ Public Module Server
         Threading.Thread.Sleep(Threading.Timeout.Infinite)
     End Sub
 
-    Public Function Start(ByVal folder As String, ByVal port As Integer) As HttpListener
+    Public Sub Start(ByVal folder As String, ByVal port As Integer)
         Dim listener As New HttpListener()
         ' Requests for every host come here through the proxy setting.
         listener.Prefixes.Add("http://+:" & port & "/")
@@ -23,8 +23,7 @@ Public Module Server
                                            End Sub)
         worker.IsBackground = True
         worker.Start()
-        Return listener
-    End Function
+    End Sub
 
     Private Sub Answer(ByVal context As HttpListenerContext, ByVal folder As String)
         Dim request = context.Request
@@ -32,9 +31,10 @@ Public Module Server
         Dim parts = address.Split("/"c)
         Dim id As String = If(address = "/watch", request.QueryString("v"), If(parts.Length > 2, parts(2), ""))
         Dim body As Byte() = Nothing
-        If id <> "" AndAlso Directory.Exists(Path.Combine(folder, id)) Then
-            Dim thumbnail = Path.Combine(folder, id, "0.jpg")
-            Dim video = Directory.GetFiles(Path.Combine(folder, id)).First(Function(f) f <> thumbnail)
+        Dim videoFolder = Path.Combine(folder, If(id, ""))
+        If id <> "" AndAlso Directory.Exists(videoFolder) Then
+            Dim thumbnail = Path.Combine(videoFolder, "0.jpg")
+            Dim video = Directory.GetFiles(videoFolder).First(Function(f) f <> thumbnail)
             Dim videoAddress = "/videoplayback/" & id & "/video" & Path.GetExtension(video)
             Dim site = "http://" & request.UserHostName
             If address = "/watch" Then
