@@ -113,9 +113,7 @@ Public Class Form2
     End Sub
 
     Function startConversion()
-        ' This runs on the BackgroundWorker thread, and the label and text box writes below would
-        ' otherwise raise InvalidOperationException when a debugger is attached.
-        Control.CheckForIllegalCrossThreadCalls = False
+        ' This runs on the BackgroundWorker thread, so the control writes below go through Invoke.
         Dim vInput As String = dlgOpen.FileName
         Dim vOutput As String = dlgSave.FileName
         ' The encoder must sit in a bin folder beside the executable.
@@ -135,17 +133,17 @@ Public Class Form2
         psi.Arguments = vArgs
         psi.UseShellExecute = False
         psi.WindowStyle = ProcessWindowStyle.Hidden
-        psi.RedirectStandardError = Me.ProgressBar2.Value - 1 ' for console message
+        psi.RedirectStandardError = True ' for console message
         psi.RedirectStandardOutput = True
         psi.CreateNoWindow = True
         proc.StartInfo = psi
         proc.Start()
-        lblInfo.Text = "Encoding"
+        Me.Invoke(Sub() lblInfo.Text = "Encoding")
         ' The encoder writes its console progress to standard error, so that is the stream read
         ' here.
         stdError = proc.StandardError
         Dim vTemp As String
-        bnStart.Enabled = False
+        Me.Invoke(Sub() bnStart.Enabled = False)
         ' Each line replaces the previous one, so only the latest status is shown. Cancellation is
         ' checked before every read.
         Do
@@ -155,15 +153,19 @@ Public Class Form2
                 Exit Function
             End If
             vTemp = stdError.ReadLine()
-            txtProgress.Text = vTemp
-            RichTextBox3.Text = vTemp
+            Me.Invoke(Sub()
+                          txtProgress.Text = vTemp
+                          RichTextBox3.Text = vTemp
+                      End Sub)
         Loop Until proc.HasExited And vTemp = Nothing Or vTemp = ""
         vTemp = stdError.ReadLine()
-        txtProgress.Text = ""
-        lblInfo.Text = " Encoding Completed"
-        PictureBox6.Visible = False
-        PictureBox7.Visible = False
-        bnStart.Enabled = True
+        Me.Invoke(Sub()
+                      txtProgress.Text = ""
+                      lblInfo.Text = " Encoding Completed"
+                      PictureBox6.Visible = False
+                      PictureBox7.Visible = False
+                      bnStart.Enabled = True
+                  End Sub)
     End Function
 
     ' Handle Click Convert
@@ -180,7 +182,7 @@ Public Class Form2
             Exit Sub
         Else
             ' RunWorkerAsync throws if the worker is still busy. startConversion disables bnStart
-            ' while it runs.
+            ' while it runs, and Open and Save leave it so.
             BackgroundWorker1.RunWorkerAsync()
             PictureBox6.Visible = True
             PictureBox7.Visible = True
@@ -189,7 +191,7 @@ Public Class Form2
     End Sub
 
     Private Sub dlgSave_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles dlgSave.FileOk
-        bnStart.Enabled = True
+        bnStart.Enabled = Not BackgroundWorker1.IsBusy
         ' Options set inside FileOk take effect only the next time the dialog opens.
         dlgSave.OverwritePrompt = True
         dlgSave.DereferenceLinks = True
@@ -197,16 +199,16 @@ Public Class Form2
         dlgSave.DefaultExt = ".mp3"
         txtSave.Text = dlgSave.FileName
 
-        bnStart.Enabled = True
+        bnStart.Enabled = Not BackgroundWorker1.IsBusy
     End Sub
 
     Private Sub bnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bnSave.Click
-        bnStart.Enabled = True
+        bnStart.Enabled = Not BackgroundWorker1.IsBusy
         dlgSave.ShowDialog()
     End Sub
 
     Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bnOpen.Click
-        bnStart.Enabled = True
+        bnStart.Enabled = Not BackgroundWorker1.IsBusy
         dlgOpen.ShowDialog()
     End Sub
 
@@ -258,14 +260,13 @@ Public Class Form2
         ' Only links whose first query parameter is v are accepted. A link with "&v=" shows the
         ' invalid-url message.
         Dim index As Integer = txtUrl.Text.IndexOf("?v=")
-        If index < 0 Then
+        If index < 0 OrElse txtUrl.Text.Length < index + 3 + 11 Then
             MessageBox.Show("Please enter a valid url.", "Invalid Input",
                         MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Else
             Dim index2 As Integer = index + 3
             ' The id is the 11 characters after "?v=". For "watch?v=abcdefghijk", index is 5 and
-            ' index2 is 8. Fewer than 11 trailing characters makes Substring throw
-            ' ArgumentOutOfRangeException.
+            ' index2 is 8. A link with fewer than 11 trailing characters is invalid.
             Dim Videocode As String = txtUrl.Text.Substring((index2), 11)
             Dim thumbnailUrl As String = "http://img.youtube.com/vi/" + Videocode + "/0.jpg"
             Dim url0 As String = "http://img.youtube.com/vi/" + Videocode + "/0.jpg"
@@ -273,7 +274,12 @@ Public Class Form2
             Dim url2 As String = "http://img.youtube.com/vi/" + Videocode + "/3.jpg"
 
             ' Load fetches the image synchronously, so the form waits on the network.
-            PictureBox3.Load(thumbnailUrl)
+            Try
+                PictureBox3.Load(thumbnailUrl)
+            Catch ex As Exception
+                PictureBox3.Image = Nothing
+                MsgBox("Can not download, check your internet connecton and try again.", vbCritical, "Error")
+            End Try
         End If
     End Sub
 
@@ -365,8 +371,8 @@ Public Class Form2
         ' This search omits "=" but still skips three characters. The character after "v" is
         ' assumed to be "=".
         Dim index As Integer = txtUrl.Text.IndexOf("?v")
-        If index < 0 Then PictureBox3.Image = Nothing
-        If index < 0 Then
+        If index < 0 OrElse txtUrl.Text.Length < index + 3 + 11 Then PictureBox3.Image = Nothing
+        If index < 0 OrElse txtUrl.Text.Length < index + 3 + 11 Then
 
             MessageBox.Show("Please enter a valid url.", "Invalid Input",
                         MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -378,7 +384,12 @@ Public Class Form2
             Dim url1 As String = "http://img.youtube.com/vi/" + Videocode + "/1.jpg"
             Dim url2 As String = "http://img.youtube.com/vi/" + Videocode + "/3.jpg"
 
-            PictureBox3.Load(thumbnailUrl)
+            Try
+                PictureBox3.Load(thumbnailUrl)
+            Catch ex As Exception
+                PictureBox3.Image = Nothing
+                MsgBox("Can not download, check your internet connecton and try again.", vbCritical, "Error")
+            End Try
         End If
     End Sub
 
@@ -399,7 +410,7 @@ Public Class Form2
         bnStart.Enabled = False
         lblInfo.Text = "Canceled"
 
-        If bnStart.Enabled = False Then
+        If BackgroundWorker1.IsBusy Then
             MsgBox("Conversion cancelled!", vbExclamation)
             bnStart.Enabled = False
         Else

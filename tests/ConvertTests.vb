@@ -13,8 +13,8 @@ Public Class ConvertTests
     End Sub
 
     ''' <summary>Clicks the picture during a conversion that runs until it is ended (its input lists a pipe
-    ''' that nothing writes), checks what the form then says, and waits until the encoder has ended.</summary>
-    Private Sub EndRunningConversion(ByVal picture As PictureBox, ByVal status As String, ByVal message As String)
+    ''' that nothing writes), after the action, checks what the form then says, and waits until the encoder has ended.</summary>
+    Private Sub EndRunningConversion(ByVal picture As PictureBox, ByVal status As String, ByVal message As String, Optional ByVal during As Action = Nothing)
         Directory.CreateDirectory(Path.Combine(folder, "pipe"))
         Process.Start("mkfifo", """" & Path.Combine(folder, "pipe", "fifo") & """").WaitForExit()
         File.WriteAllText(Path.Combine(folder, "endless.ffconcat"), "ffconcat version 1.0" & vbLf & "file pipe/fifo" & vbLf)
@@ -22,6 +22,7 @@ Public Class ConvertTests
         form.bnStart.PerformClick()
         Dialogs.WaitFor(Function() form.lblInfo.Text = "Encoding" AndAlso Not form.bnStart.Enabled)
         Dim encoder = CType(GetType(flvConvert.Form2).GetField("proc", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form), Process)
+        If during IsNot Nothing Then during()
         Dialogs.Click(picture)
         Assert.Equal(status, form.lblInfo.Text)
         Assert.Equal({message}, dialogs.Messages)
@@ -33,8 +34,13 @@ Public Class ConvertTests
         Dim output = Path.Combine(folder, "out.mp3")
         Choose(Site.Video, output)
         Assert.Equal({Site.Video, output}, {form.txtOpen.Text, form.txtSave.Text})
+        Dim offThread = False
+        AddHandler form.lblInfo.TextChanged, Sub() offThread = offThread Or form.InvokeRequired
+        ' The download bar's value has no bearing on the conversion.
+        form.ProgressBar2.Value = 1
         form.bnStart.PerformClick()
         Dialogs.WaitFor(Function() form.lblInfo.Text = " Encoding Completed" AndAlso Not form.BackgroundWorker1.IsBusy)
+        Assert.False(offThread)
         Dim probe As New ProcessStartInfo("ffprobe", "-v error -show_entries format=format_name -of csv=p=0 """ & output & """")
         probe.UseShellExecute = False
         probe.RedirectStandardOutput = True
@@ -61,6 +67,18 @@ Public Class ConvertTests
     <Fact>
     Public Sub TheStopPictureCancelsAndKillsTheEncoder()
         EndRunningConversion(form.PStop, "Canceled", "Conversion cancelled!")
+    End Sub
+
+    <Fact>
+    Public Sub OpenDuringAConversionLeavesConvertDisabled()
+        EndRunningConversion(form.PStop, "Canceled", "Conversion cancelled!",
+                             Sub()
+                                 dialogs.FileNames.Enqueue(Site.Video)
+                                 form.bnOpen.PerformClick()
+                                 Assert.Equal(Site.Video, form.txtOpen.Text)
+                                 Assert.False(form.bnStart.Enabled)
+                                 form.bnStart.PerformClick()
+                             End Sub)
     End Sub
 
     <Fact>

@@ -13,11 +13,23 @@ Public Class Form2Tests
     End Sub
 
     <Fact>
-    Public Sub PasteOfATextWithoutALinkSaysItIsInvalid()
+    Public Sub PasteOfATextWithoutAWholeLinkSaysItIsInvalid()
         Clipboard.SetText("no link here")
         form.btnPaste.PerformClick()
         Assert.Null(form.PictureBox3.Image)
-        Assert.Equal({"Please enter a valid url.", "Please enter a valid url."}, dialogs.Messages)
+        Clipboard.SetText(Site.Link.Remove(Site.Link.Length - 1))
+        form.btnPaste.PerformClick()
+        Assert.Equal(Enumerable.Repeat("Please enter a valid url.", 4), dialogs.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub PasteOfALinkTheSiteDoesNotHoldCannotDownloadItsThumbnail()
+        Clipboard.SetText(Site.Link)
+        form.btnPaste.PerformClick()
+        Clipboard.SetText(Site.Link.Replace(Site.Id, "zzzzzzzzzzz"))
+        form.btnPaste.PerformClick()
+        Assert.Null(form.PictureBox3.Image)
+        Assert.Equal(Enumerable.Repeat("Can not download, check your internet connecton and try again.", 2), dialogs.Messages)
     End Sub
 
     <Fact>

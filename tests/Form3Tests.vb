@@ -23,11 +23,23 @@ Public Class Form3Tests
     End Sub
 
     <Fact>
-    Public Sub PasteOfATextWithoutALinkSaysItIsInvalid()
+    Public Sub PasteOfATextWithoutAWholeLinkSaysItIsInvalid()
         Clipboard.SetText("no link here")
         form.Button1.PerformClick()
         Assert.Null(form.PictureBox1.Image)
-        Assert.Equal({"Please enter a valid url.", "Please enter a valid url."}, dialogs.Messages)
+        Clipboard.SetText(Site.Link.Remove(Site.Link.Length - 1))
+        form.Button1.PerformClick()
+        Assert.Equal(Enumerable.Repeat("Please enter a valid url.", 4), dialogs.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub PasteOfALinkTheSiteDoesNotHoldCannotDownloadItsThumbnail()
+        Clipboard.SetText(Site.Link)
+        form.Button1.PerformClick()
+        Clipboard.SetText(Site.Link.Replace(Site.Id, "zzzzzzzzzzz"))
+        form.Button1.PerformClick()
+        Assert.Null(form.PictureBox1.Image)
+        Assert.Equal(Enumerable.Repeat("Can not download, check your internet connecton and try again.", 2), dialogs.Messages)
     End Sub
 
     <Fact>
@@ -47,7 +59,15 @@ Public Class Form3Tests
 
     <Fact>
     Public Sub DownloadOfAnIdTheSiteDoesNotHoldCannotDownload()
+        ' The window goes on taking its messages while it waits for the page.
+        Dim handshake = GetType(flvConvert.Form3).GetField("x", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim tickedWhileWaiting = False
+        Dim timer As New Timer() With {.Interval = 1}
+        AddHandler timer.Tick, Sub() tickedWhileWaiting = tickedWhileWaiting Or (form.DownladURL.IsBusy AndAlso CInt(handshake.GetValue(form)) = 0)
+        timer.Start()
         Download("zzzzzzzzzzz", "thumb.jpg")
+        timer.Stop()
+        Assert.True(tickedWhileWaiting)
         Assert.Equal("Can not download, check your internet connecton and try again.", dialogs.Messages.Last())
         Assert.False(File.Exists(Path.Combine(folder, "thumb.jpg")))
     End Sub
