@@ -112,7 +112,7 @@ Public Class Form2
         ComboBox1.SelectedIndex = 0
     End Sub
 
-    Function startConversion()
+    Sub startConversion()
         ' This runs on the BackgroundWorker thread, so the control writes below go through Invoke.
         Dim vInput As String = dlgOpen.FileName
         Dim vOutput As String = dlgSave.FileName
@@ -150,7 +150,7 @@ Public Class Form2
             If BackgroundWorker1.CancellationPending Then
                 ' This leaves the labels and bnStart as they are. The running process is ended
                 ' only by the stop and pause handlers.
-                Exit Function
+                Exit Sub
             End If
             vTemp = stdError.ReadLine()
             Me.Invoke(Sub()
@@ -166,7 +166,7 @@ Public Class Form2
                       PictureBox7.Visible = False
                       bnStart.Enabled = True
                   End Sub)
-    End Function
+    End Sub
 
     ' Handle Click Convert
     Private Sub bnStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bnStart.Click
