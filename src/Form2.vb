@@ -104,7 +104,7 @@ Public Class Form2
     Private youtubeVideoId As String
     Private mFile As Object
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         PictureBox6.Visible = False
         PictureBox7.Visible = False
         wc = New WebClient()
