@@ -240,9 +240,9 @@ Public Class Form2
 
             ' GetVideo and GetBytes block the UI thread. Timer1 ticks, and therefore the progress
             ' bar, do not advance until the file is written.
-            Dim Result1 = YouTube.[Default].GetVideo(txtUrl.Text)
+            Dim video = YouTube.[Default].GetVideo(txtUrl.Text)
             ' WriteAllBytes replaces any existing file with the same name.
-            File.WriteAllBytes(FolderBrowserDialog1.SelectedPath & "\" & Result1.FullName, Result1.GetBytes())
+            File.WriteAllBytes(FolderBrowserDialog1.SelectedPath & "\" & video.FullName, video.GetBytes())
         End If
 
     End Sub
@@ -264,10 +264,10 @@ Public Class Form2
             MessageBox.Show("Please enter a valid url.", "Invalid Input",
                         MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Else
-            Dim index2 As Integer = index + 3
+            Dim videoIdstartindex As Integer = index + 3
             ' The id is the 11 characters after "?v=". For "watch?v=abcdefghijk", index is 5 and
-            ' index2 is 8. A link with fewer than 11 trailing characters is invalid.
-            Dim Videocode As String = txtUrl.Text.Substring((index2), 11)
+            ' videoIdstartindex is 8. A link with fewer than 11 trailing characters is invalid.
+            Dim Videocode As String = txtUrl.Text.Substring(videoIdstartindex, 11)
             Dim thumbnailUrl As String = "http://img.youtube.com/vi/" + Videocode + "/0.jpg"
             Dim url0 As String = "http://img.youtube.com/vi/" + Videocode + "/0.jpg"
             Dim url1 As String = "http://img.youtube.com/vi/" + Videocode + "/1.jpg"
@@ -377,8 +377,8 @@ Public Class Form2
             MessageBox.Show("Please enter a valid url.", "Invalid Input",
                         MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Else
-            Dim index2 As Integer = index + 3
-            Dim Videocode As String = txtUrl.Text.Substring((index2), 11)
+            Dim videoIdstartindex As Integer = index + 3
+            Dim Videocode As String = txtUrl.Text.Substring(videoIdstartindex, 11)
             Dim thumbnailUrl As String = "http://img.youtube.com/vi/" + Videocode + "/0.jpg"
             Dim url0 As String = "http://img.youtube.com/vi/" + Videocode + "/0.jpg"
             Dim url1 As String = "http://img.youtube.com/vi/" + Videocode + "/1.jpg"
