@@ -269,9 +269,6 @@ Public Class Form2
             ' videoIdstartindex is 8. A link with fewer than 11 trailing characters is invalid.
             Dim Videocode As String = txtUrl.Text.Substring(videoIdstartindex, 11)
             Dim thumbnailUrl As String = "http://img.youtube.com/vi/" + Videocode + "/0.jpg"
-            Dim url0 As String = "http://img.youtube.com/vi/" + Videocode + "/0.jpg"
-            Dim url1 As String = "http://img.youtube.com/vi/" + Videocode + "/1.jpg"
-            Dim url2 As String = "http://img.youtube.com/vi/" + Videocode + "/3.jpg"
 
             ' Load fetches the image synchronously, so the form waits on the network.
             Try
@@ -380,9 +377,6 @@ Public Class Form2
             Dim videoIdstartindex As Integer = index + 3
             Dim Videocode As String = txtUrl.Text.Substring(videoIdstartindex, 11)
             Dim thumbnailUrl As String = "http://img.youtube.com/vi/" + Videocode + "/0.jpg"
-            Dim url0 As String = "http://img.youtube.com/vi/" + Videocode + "/0.jpg"
-            Dim url1 As String = "http://img.youtube.com/vi/" + Videocode + "/1.jpg"
-            Dim url2 As String = "http://img.youtube.com/vi/" + Videocode + "/3.jpg"
 
             Try
                 PictureBox3.Load(thumbnailUrl)
